@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' Late-bound table of message counts indexed (state j 0 to 7, msg_spacer 0 to 5). States 0 to
     ''' 5 are inputs and 6 to 7 are outputs. It must be filled before calc_ntw runs.
     ''' </summary>
-    Dim num_nodes_rg ' As Object
+    Dim num_nodes_rg = New Integer(7, 5) {} ' As Object
     ''' <summary>
     ''' Serves both as the AO readback processing offset and as the fixed offset that sets the
     ''' latest slot for every output message.
@@ -26,7 +26,7 @@ Partial Public Class Form1
     ''' Indexed by state j from 0 to 7. The entries must equal the Case strings used in calc_ntw
     ''' ("RTD", "TC", "AI", "DI", "DO_RDBK", "AO_RDBK"), or those inputs are never placed.
     ''' </summary>
-    Dim ln_message_type_string ' This variable is used to map the message number to the message type
+    Dim ln_message_type_string = {"RTD", "TC", "AI", "DI", "AO_RDBK", "DO_RDBK", "AO", "DO"} ' This variable is used to map the message number to the message type
 
     ''' <summary>
     ''' Builds the input and output slot maps for the selected bus speed, paints both grids, lists

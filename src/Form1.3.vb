@@ -82,7 +82,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Baud needs at least three entries, otherwise this setter throws and the rest of the
             ' setup below is skipped.
@@ -106,6 +106,8 @@ Partial Public Class Form1
             MsgBox("Error in form1 load", MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
+
+    Private Const charactersAllowed As String = "0123456789"
 
     ''' <summary>
     ''' Removes every character not in charactersAllowed and puts the caret back near where the user
