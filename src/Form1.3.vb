@@ -127,12 +127,17 @@ Partial Public Class Form1
                 ' still walks the original text, so later copies of the same character find
                 ' nothing left to remove.
                 cterTest = cterTest.Replace(c, String.Empty)
-                ' This stays 1 however many characters were removed, because one keystroke adds at
-                ' most one character. For "12a" with the caret at 3, the text becomes "12" and the
-                ' caret ends at 2.
-                lenReduce = 1
+                ' Every character removed stood before the caret, in what was just typed or pasted.
+                ' For "12a" with the caret at 3, the text becomes "12" and the caret ends at 2.
+                lenReduce = TextBox1.Text.Length - cterTest.Length
             End If
         Next
+        ' Digits that take the count past Int32 are refused too, from the caret backwards, so the
+        ' handlers' Convert.ToInt32 always succeeds.
+        Do While cterTest <> "" AndAlso Not Integer.TryParse(cterTest, Nothing)
+            lenReduce = lenReduce + 1
+            cterTest = cterTest.Remove(insertPoint - lenReduce, 1)
+        Loop
         TextBox1.Text = cterTest
         ' A selection length of 0 only places the caret and selects nothing.
         TextBox1.[Select](insertPoint - lenReduce, 0)
@@ -141,9 +146,8 @@ Partial Public Class Form1
     Private Sub RTD_5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RTD_5.TextChanged
         check_for_number(RTD_5)
         If RTD_5.Text <> "" Then
-            ' The result is discarded. The call is there so that text which is not a valid Int32,
-            ' such as a value above 2147483647, throws before num_nodes_rg is written. This
-            ' handler does not catch that exception.
+            ' The result is discarded. check_for_number has already kept the text a valid Int32,
+            ' so this call does not throw.
             System.Convert.ToInt32(RTD_5.Text)
             ' The text is converted implicitly to the element type of num_nodes_rg. Rows are node
             ' types: RTD 0, TC 1, AI 2, DI 3, AO_RDBK 4, DO_RDBK 5. Columns are rate groups 5, 10,

@@ -34,6 +34,20 @@ Public Class Form1Tests
         Return CType(form.Controls(list), ListView).Items.Cast(Of ListViewItem)().Select(Function(item) item.Text & " " & item.SubItems(1).Text).ToArray()
     End Function
 
+    ' A count past what the slot tables hold ends in a message box. This closes each one the form
+    ' opens while action runs.
+    Private Shared Sub CloseMessageBoxesDuring(ByVal action As Action)
+        Using closer As New Timer With {.Interval = 100}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(open) open.Modal).ToList()
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            action()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub StartChoosesBaud500WithEmptyGridsAndNoWarning()
         Using form = ShowForm()
@@ -165,6 +179,9 @@ Public Class Form1Tests
                 {53, Color.MediumPurple}, {54, Color.MediumPurple}, {55, Color.MediumPurple}})
             box.Clear()
             AssertPainted(form, "DataGridView1", New Dictionary(Of Integer, Color))
+            ' Digits that would take the count past Int32 are refused as they are typed.
+            CloseMessageBoxesDuring(Sub() box.AppendText("99999999999"))
+            Assert.Equal("999999999", box.Text)
         End Using
     End Sub
 
