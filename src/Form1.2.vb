@@ -138,16 +138,16 @@ Partial Public Class Form1
                         If msg_spacer = 1 Then
                             faster_than_20ms_used = True
                         End If
+                        If num_input_messages >= ln_input_message_map.Length Then
+                            MsgBox("Number of input messsages exceeds available slots")
+                            Exit Sub
+                        End If
                         'Store the information in the array
                         ln_input_message_map(num_input_messages).rateGroup = 5 * 2 ^ msg_spacer 'keep track of which rate group the message is going into
                         ln_input_message_map(num_input_messages).msgOffset = processing_offsets_to_use(j)
                         ln_input_message_map(num_input_messages).msgNumber = num_input_messages 'keeps track of what message number I'm on
                         ln_input_message_map(num_input_messages).msgType = ln_message_type_string(j)
                         num_input_messages = num_input_messages + 1 'update the total number of messages stored
-                        If num_input_messages > ln_input_message_map.Length Then
-                            MsgBox("Number of input messsages exceeds available slots")
-                            Exit Sub
-                        End If
                     Next
                     k = k + 1 'keeps track of when I exceed 128 messages
                 Next 'for j - all the ... in the loop
@@ -172,6 +172,10 @@ Partial Public Class Form1
                         If msg_spacer = 1 Then
                             faster_than_20ms_used = True
                         End If
+                        If num_output_messages >= ln_output_message_map.Length Then
+                            MsgBox("Number of output messsages exceeds available slots")
+                            Exit Sub
+                        End If
                         'Store the information in the array
                         ln_output_message_map(num_output_messages).rateGroup = 5 * 2 ^ msg_spacer 'keep track of which rate group the message is going into
                         ' Output states 6 and 7 both get the bare 50 processing unit.
@@ -179,10 +183,6 @@ Partial Public Class Form1
                         ln_output_message_map(num_output_messages).msgNumber = num_output_messages 'keeps track of what message number I'm on
                         ln_output_message_map(num_output_messages).msgType = ln_message_type_string(j)
                         num_output_messages = num_output_messages + 1 'update the total number of messages stored
-                        If num_output_messages > ln_output_message_map.Length Then
-                            MsgBox("Number of output messsages exceeds available slots")
-                            Exit Sub
-                        End If
                     Next
                     k = k + 1 'keeps track of when I exceed 128 messages
                 Next 'for j - all the ... in the loop
