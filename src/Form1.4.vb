@@ -246,7 +246,7 @@ Partial Public Class Form1
         Try
             Dim msgboxstring As String
             msgboxstring = "Obtanix RTCNet Configuration Tool" & vbCrLf & vbCrLf & "Version V4" & vbCrLf & vbCrLf & "sw p/n 9927-2578 A" & vbCrLf & vbCrLf & "Copyright © Obtanix 2012"
-            MsgBox(msgboxstring, MsgBoxStyle.Critical, "About RTCNet Configuration Tool")
+            MsgBox(msgboxstring, MsgBoxStyle.Information, "About RTCNet Configuration Tool")
         Catch excep As Exception
             MsgBox("err", MsgBoxStyle.Critical, "Error")
         End Try
