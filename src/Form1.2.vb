@@ -35,7 +35,7 @@ Partial Public Class Form1
     ''' painted.
     ''' </summary>
     Sub calc_ntw() 'new ntw generator (for loadable data base)
-        Dim j, k, x, y, z As Integer
+        Dim j, x, y, z As Integer
 
         Dim rg_temp As Integer
 
@@ -48,7 +48,6 @@ Partial Public Class Form1
         Dim ln_output_slot_map(128) As ln_input_message_map_type 'the output messages placed into slots
         Dim num_output_messages_couldnt_fit As Integer 'number of output messages that couldn't be placed
 
-        Dim rtd_num_of_blocks As Integer
         Dim RTD_offset As Integer
         Dim redundant_used As Boolean
         Dim faster_than_20ms_used As Boolean
@@ -96,7 +95,6 @@ Partial Public Class Form1
             processing_offsets_to_use(5) = ln_processing_time.do_rdbk_offset + processing_unit
             processing_offsets_to_use(6) = processing_unit
             processing_offsets_to_use(7) = processing_unit
-            Dim ln_states() As Integer = {0, 1, 2, 3, 4, 5}
 
             'INPUTS-------------------------------------------------------------------
             'set variables to 0
@@ -149,7 +147,6 @@ Partial Public Class Form1
                         ln_input_message_map(num_input_messages).msgType = ln_message_type_string(j)
                         num_input_messages = num_input_messages + 1 'update the total number of messages stored
                     Next
-                    k = k + 1 'keeps track of when I exceed 128 messages
                 Next 'for j - all the ... in the loop
 
                 'OUTPUTS-----------------------------------------------------------------
@@ -184,17 +181,12 @@ Partial Public Class Form1
                         ln_output_message_map(num_output_messages).msgType = ln_message_type_string(j)
                         num_output_messages = num_output_messages + 1 'update the total number of messages stored
                     Next
-                    k = k + 1 'keeps track of when I exceed 128 messages
                 Next 'for j - all the ... in the loop
 
                 rg_temp = rg_temp - 1
                 msg_spacer = msg_spacer - 1
             Loop While msg_spacer >= 0
 
-            ' Total input count, used in the margin check at the end.
-            rtd_num_of_blocks = num_input_messages
-
-            Dim num_of_mgs_placed(6) As Integer
             Dim number_of_messages(6) As Integer
             Dim num_of_mgs_missed(6) As Integer
             Dim offset As Integer
@@ -809,10 +801,10 @@ Partial Public Class Form1
             ' group 20, 10 inputs and 2 outputs in group 20: 20000 - 1250 - 250 = 18500.
             If highest_group = rg_temp Then
                 'if the other rate group is the same
-                temp1 = rg_temp * 1000 - (rtd_num_of_blocks * offset) - (out_group_used * offset)
+                temp1 = rg_temp * 1000 - (num_input_messages * offset) - (out_group_used * offset)
             Else
                 'else you have to use a specail formula because one is slower than the other
-                temp1 = rg_temp * 1000 - (rtd_num_of_blocks * offset)
+                temp1 = rg_temp * 1000 - (num_input_messages * offset)
             End If
 
             ' Same margin for the output side. When inputs share the fastest group, its input

@@ -92,16 +92,8 @@ Partial Public Class Form1
             Label46.Hide()
 
             DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
-            Dim tmp_subtitle As New DataGridViewTextBoxColumn()
-            tmp_subtitle.HeaderText = "Subtitle"
-            tmp_subtitle.MinimumWidth = 50
-            tmp_subtitle.FillWeight = 100
             DataGridView2.ColumnCount = 64
             DataGridView2.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
-            Dim tmp_subtitle2 As New DataGridViewTextBoxColumn()
-            tmp_subtitle2.HeaderText = "Subtitle"
-            tmp_subtitle2.MinimumWidth = 50
-            tmp_subtitle2.FillWeight = 100
         Catch ex As Exception
             MsgBox("Error in form1 load", MsgBoxStyle.Critical, "Error")
         End Try

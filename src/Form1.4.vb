@@ -18,9 +18,8 @@ Partial Public Class Form1
         If DO_RDBK_10.Text <> "" Then
             ' Text reaching this point must be a whole number within Int32 range. Convert.ToInt32
             ' throws otherwise, before the table cell is updated and before calc_ntw runs.
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_RDBK_10.Text)
-            ' The cell receives the box text as a String, not the parsed integer. An empty box
-            ' stores Integer 0, so a cell can hold either type.
+            Convert.ToInt32(DO_RDBK_10.Text)
+            ' The table is an Integer array, so the box text is stored as its number.
             num_nodes_rg(5, 1) = DO_RDBK_10.Text
         Else
             num_nodes_rg(5, 1) = 0
@@ -30,7 +29,7 @@ Partial Public Class Form1
     Private Sub DO_RDBK_20_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_RDBK_20.TextChanged
         check_for_number(DO_RDBK_20)
         If DO_RDBK_20.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_RDBK_20.Text)
+            Convert.ToInt32(DO_RDBK_20.Text)
             num_nodes_rg(5, 2) = DO_RDBK_20.Text
         Else
             num_nodes_rg(5, 2) = 0
@@ -40,7 +39,7 @@ Partial Public Class Form1
     Private Sub DO_RDBK_40_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_RDBK_40.TextChanged
         check_for_number(DO_RDBK_40)
         If DO_RDBK_40.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_RDBK_40.Text)
+            Convert.ToInt32(DO_RDBK_40.Text)
             num_nodes_rg(5, 3) = DO_RDBK_40.Text
         Else
             num_nodes_rg(5, 3) = 0
@@ -50,7 +49,7 @@ Partial Public Class Form1
     Private Sub DO_RDBK_80_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_RDBK_80.TextChanged
         check_for_number(DO_RDBK_80)
         If DO_RDBK_80.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_RDBK_80.Text)
+            Convert.ToInt32(DO_RDBK_80.Text)
             num_nodes_rg(5, 4) = DO_RDBK_80.Text
         Else
             num_nodes_rg(5, 4) = 0
@@ -60,7 +59,7 @@ Partial Public Class Form1
     Private Sub DO_RDBK_160_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_RDBK_160.TextChanged
         check_for_number(DO_RDBK_160)
         If DO_RDBK_160.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_RDBK_160.Text)
+            Convert.ToInt32(DO_RDBK_160.Text)
             num_nodes_rg(5, 5) = DO_RDBK_160.Text
         Else
             num_nodes_rg(5, 5) = 0
@@ -78,7 +77,7 @@ Partial Public Class Form1
     Private Sub AO_5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AO_5.TextChanged
         check_for_number(AO_5)
         If AO_5.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(AO_5.Text)
+            Convert.ToInt32(AO_5.Text)
             num_nodes_rg(6, 0) = AO_5.Text
         Else
             num_nodes_rg(6, 0) = 0
@@ -88,7 +87,7 @@ Partial Public Class Form1
     Private Sub AO_10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AO_10.TextChanged
         check_for_number(AO_10)
         If AO_10.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(AO_10.Text)
+            Convert.ToInt32(AO_10.Text)
             num_nodes_rg(6, 1) = AO_10.Text
         Else
             num_nodes_rg(6, 1) = 0
@@ -98,7 +97,7 @@ Partial Public Class Form1
     Private Sub AO_20_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AO_20.TextChanged
         check_for_number(AO_20)
         If AO_20.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(AO_20.Text)
+            Convert.ToInt32(AO_20.Text)
             num_nodes_rg(6, 2) = AO_20.Text
         Else
             num_nodes_rg(6, 2) = 0
@@ -108,7 +107,7 @@ Partial Public Class Form1
     Private Sub AO_40_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AO_40.TextChanged
         check_for_number(AO_40)
         If AO_40.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(AO_40.Text)
+            Convert.ToInt32(AO_40.Text)
             num_nodes_rg(6, 3) = AO_40.Text
         Else
             num_nodes_rg(6, 3) = 0
@@ -118,7 +117,7 @@ Partial Public Class Form1
     Private Sub AO_80_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AO_80.TextChanged
         check_for_number(AO_80)
         If AO_80.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(AO_80.Text)
+            Convert.ToInt32(AO_80.Text)
             num_nodes_rg(6, 4) = AO_80.Text
         Else
             num_nodes_rg(6, 4) = 0
@@ -128,7 +127,7 @@ Partial Public Class Form1
     Private Sub AO_160_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AO_160.TextChanged
         check_for_number(AO_160)
         If AO_160.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(AO_160.Text)
+            Convert.ToInt32(AO_160.Text)
             num_nodes_rg(6, 5) = AO_160.Text
         Else
             num_nodes_rg(6, 5) = 0
@@ -144,7 +143,7 @@ Partial Public Class Form1
     Private Sub DO_5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_5.TextChanged
         check_for_number(DO_5)
         If DO_5.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_5.Text)
+            Convert.ToInt32(DO_5.Text)
             num_nodes_rg(7, 0) = DO_5.Text
         Else
             num_nodes_rg(7, 0) = 0
@@ -154,7 +153,7 @@ Partial Public Class Form1
     Private Sub DO_10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_10.TextChanged
         check_for_number(DO_10)
         If DO_10.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_10.Text)
+            Convert.ToInt32(DO_10.Text)
             num_nodes_rg(7, 1) = DO_10.Text
         Else
             num_nodes_rg(7, 1) = 0
@@ -164,7 +163,7 @@ Partial Public Class Form1
     Private Sub DO_20_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_20.TextChanged
         check_for_number(DO_20)
         If DO_20.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_20.Text)
+            Convert.ToInt32(DO_20.Text)
             num_nodes_rg(7, 2) = DO_20.Text
         Else
             num_nodes_rg(7, 2) = 0
@@ -174,7 +173,7 @@ Partial Public Class Form1
     Private Sub DO_40_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_40.TextChanged
         check_for_number(DO_40)
         If DO_40.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_40.Text)
+            Convert.ToInt32(DO_40.Text)
             num_nodes_rg(7, 3) = DO_40.Text
         Else
             num_nodes_rg(7, 3) = 0
@@ -184,7 +183,7 @@ Partial Public Class Form1
     Private Sub DO_80_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_80.TextChanged
         check_for_number(DO_80)
         If DO_80.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_80.Text)
+            Convert.ToInt32(DO_80.Text)
             num_nodes_rg(7, 4) = DO_80.Text
         Else
             num_nodes_rg(7, 4) = 0
@@ -194,7 +193,7 @@ Partial Public Class Form1
     Private Sub DO_160_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO_160.TextChanged
         check_for_number(DO_160)
         If DO_160.Text <> "" Then
-            Dim dio_n_dec As Integer = Convert.ToInt32(DO_160.Text)
+            Convert.ToInt32(DO_160.Text)
             num_nodes_rg(7, 5) = DO_160.Text
         Else
             num_nodes_rg(7, 5) = 0
@@ -209,7 +208,6 @@ Partial Public Class Form1
         ' The handler also catches anything thrown inside calc_ntw, which then shows only the
         ' generic error box.
         Try
-            Dim baud_rate As Integer = 10
             ' Only these four bus speeds trigger a recalculation. Any other selection leaves the
             ' previous results on screen. SelectedItem is compared as a string through late
             ' binding, because this file does not set Option Strict On.
