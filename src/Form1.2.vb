@@ -230,8 +230,7 @@ Partial Public Class Form1
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
                                 End If
-                                'makes sure the integer of z is not using a fraction multiple
-                                x = Int(z)
+                                x = z
 
                                 'make it possible to get split up timings (e.g. .5 messages in .2, .1, .1, .1)
                                 For x = x To 1 Step -1
@@ -299,8 +298,7 @@ Partial Public Class Form1
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
                                 End If
-                                'makes sure the number has no fractions
-                                x = Int(z)
+                                x = z
 
                                 For x = x To 1 Step -1
                                     If ln_input_slot_map(x - 1).rateGroup = 0 Then
@@ -360,8 +358,7 @@ Partial Public Class Form1
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
                                 End If
-                                'makes sure the integer of z is not using a fraction multiple
-                                x = Int(z)
+                                x = z
 
                                 'make it possible to get split up timings (e.g. .5 messages in .2, .1, .1, .1)
                                 For x = x To 1 Step -1
@@ -422,8 +419,7 @@ Partial Public Class Form1
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
                                 End If
-                                'makes sure the integer of z is not using a fraction multiple
-                                x = Int(z)
+                                x = z
 
                                 'make it possible to get split up timings (e.g. .5 messages in .2, .1, .1, .1)
                                 For x = x To 1 Step -1
@@ -474,8 +470,7 @@ Partial Public Class Form1
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
                                 End If
-                                'makes sure the integer of z is not using a fraction multiple
-                                x = Int(z)
+                                x = z
 
                                 'make it possible to get split up timings (e.g. .5 messages in .2, .1, .1, .1)
                                 For x = x To 1 Step -1
@@ -528,13 +523,12 @@ Partial Public Class Form1
                                     RTD_offset = RTD_offset - (RTD_offset Mod offset)
                                 End If
                                 'convert the RTD_offset into slot number
-                                z = Fix(RTD_offset \ offset)
+                                z = (RTD_offset \ offset)
 
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
                                 End If
-                                'makes sure the number has no fractions
-                                x = Int(z)
+                                x = z
 
                                 'make it possible to get split up timings (e.g. .5 messages in .2, .1, .1, .1)
                                 For x = x To 1 Step -1
@@ -605,8 +599,7 @@ Partial Public Class Form1
                         If faster_than_20ms_used AndAlso RTD_offset > (10000 \ offset) Then
                             RTD_offset = (10000 \ offset)
                         End If
-                        'makes sure the number has no fractions
-                        x = Int(RTD_offset)
+                        x = RTD_offset
 
                         'make it possible to get split up timings (e.g. .5 messages in .2, .1, .1, .1)
                         For x = x To 1 Step -1
