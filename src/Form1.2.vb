@@ -18,8 +18,7 @@ Partial Public Class Form1
     Private Shared num_messages_couldnt_fit As Integer
     ''' <summary>
     ''' Start value for lowest_group and highest_group. It is above the slowest group (160), so the
-    ''' first group with messages always replaces it, and it stays 500 for a side with none. The
-    ''' same value is also compared with the selected bus speed when the grid size is chosen.
+    ''' first group with messages always replaces it, and it stays 500 for a side with none.
     ''' </summary>
     Private Const RG_NONE As Integer = 500
     ''' <summary>
@@ -638,7 +637,7 @@ Partial Public Class Form1
             Loop While msg_spacer >= -1
 
             'Putting the messages into the grid
-            If Convert.ToInt32(Baud.SelectedItem) = RG_NONE Then
+            If Convert.ToInt32(Baud.SelectedItem) = 500 Then
                 ' The column count is the slot count for the speed: 64 at 500, 128 at 1000, 32 at
                 ' 250, 16 at 125. x starts at the last column. longest_number is the number of
                 ' slots past the 20 ms cap, e.g. 128 - 10000 \ 125 = 48 at 1000, 64 - 40 = 24 at
@@ -713,7 +712,7 @@ Partial Public Class Form1
                 longest_number = 0
             End If
 
-            If Convert.ToInt32(Baud.SelectedItem) = RG_NONE Then
+            If Convert.ToInt32(Baud.SelectedItem) = 500 Then
                 DataGridView2.ColumnCount = 64
                 DataGridView2.GridColor = Color.Black
                 x = 127 \ 2
