@@ -17,8 +17,8 @@ Partial Public Class Form1
 
     Private Shared num_messages_couldnt_fit As Integer
     ''' <summary>
-    ''' Start value for lowest_group and highest_group. It is above the slowest group (160), so the
-    ''' first group with messages always replaces it, and it stays 500 for a side with none.
+    ''' Start value for lowest_group and out_lowest_group. It is above the slowest group (160), so
+    ''' the first group with messages always replaces it, and it stays 500 for a side with none.
     ''' </summary>
     Private Const RG_NONE As Integer = 500
     ''' <summary>
@@ -36,7 +36,7 @@ Partial Public Class Form1
     Sub calc_ntw() 'new ntw generator (for loadable data base)
         Dim j, x, y, z As Integer
 
-        Dim rg_temp As Integer
+        Dim lowest_rg As Integer
 
         ' (128) gives 129 entries, indices 0 to 128.
         Dim ln_input_message_map(128) As ln_input_message_map_type 'a structure containing the input messages
@@ -47,12 +47,12 @@ Partial Public Class Form1
         Dim ln_output_slot_map(128) As ln_input_message_map_type 'the output messages placed into slots
         Dim num_output_messages_couldnt_fit As Integer 'number of output messages that couldn't be placed
 
-        Dim RTD_offset As Integer
+        Dim latest_offset As Integer
         Dim redundant_used As Boolean
         Dim faster_than_20ms_used As Boolean
         ' Rate group = 5 * 2 ^ msg_spacer, so 5 gives 160 and 0 gives 5.
         Dim msg_spacer As Integer 'stores how many 8 slots are available
-        Dim highest_group As Integer 'based on the baud rate, the slowest group is allowed
+        Dim out_lowest_group As Integer 'the fastest output group, as lowest_group is for inputs
         Dim lowest_group As Integer 'keeps track of which group is being added
         Dim max_num_in_grp As Integer 'tells how many messages are allowed in the current group
         Dim group_used As Integer 'number in each group in the for statement
@@ -99,11 +99,10 @@ Partial Public Class Form1
             'set variables to 0
             num_input_messages = 0
             'storeage is [0..128]
-            rg_temp = 0
 
             '3 - 20 hz messages
             lowest_group = RG_NONE
-            highest_group = RG_NONE
+            out_lowest_group = RG_NONE
 
             'EIC RTDs
             msg_spacer = 5
@@ -154,10 +153,10 @@ Partial Public Class Form1
                     max_num_in_grp = num_nodes_rg(j, msg_spacer)
                     For x = 0 To max_num_in_grp - 1
 
-                        If highest_group > 5 * 2 ^ msg_spacer Then
-                            ' Same tracking for outputs: highest_group ends as the fastest output
+                        If out_lowest_group > 5 * 2 ^ msg_spacer Then
+                            ' Same tracking for outputs: out_lowest_group ends as the fastest output
                             ' group, and out_group_used as its count.
-                            highest_group = 5 * 2 ^ msg_spacer
+                            out_lowest_group = 5 * 2 ^ msg_spacer
                             out_group_used = 0 'reset the number used to 0
                         End If
 
@@ -182,7 +181,6 @@ Partial Public Class Form1
                     Next
                 Next 'for j - all the ... in the loop
 
-                rg_temp = rg_temp - 1
                 msg_spacer = msg_spacer - 1
             Loop While msg_spacer >= 0
 
@@ -214,13 +212,13 @@ Partial Public Class Form1
                             If ln_input_message_map(j - 1).rateGroup = 5 * 2 ^ msg_spacer Then
 
                                 'makes sure the rtd starts of a slot and not just somewhere (e.g .15, .1, and then .5 into 1 slot)
-                                If RTD_offset Mod offset <> 0 Then
-                                    RTD_offset = RTD_offset - (RTD_offset Mod offset)
+                                If latest_offset Mod offset <> 0 Then
+                                    latest_offset = latest_offset - (latest_offset Mod offset)
                                 End If
                                 'calculate the postion available on the next slot (ex .7 slot will have an available postion on the next .5 slot)
-                                RTD_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
-                                'convert the RTD_offset into slot number
-                                z = (RTD_offset \ offset)
+                                latest_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
+                                'convert the latest_offset into slot number
+                                z = (latest_offset \ offset)
                                 ' z is the last slot whose start still leaves room for the
                                 ' processing offset inside the group period. Example at 1000
                                 ' (offset 125), rate group 40 RTD: 4000 - 1200 = 2800, and 2800 \
@@ -287,13 +285,13 @@ Partial Public Class Form1
                             If ln_input_message_map(j - 1).rateGroup = 5 * 2 ^ msg_spacer Then
 
                                 'makes sure the messages start of the half slot and not the full slot
-                                If RTD_offset Mod offset <> 0 Then
-                                    RTD_offset = RTD_offset - (RTD_offset Mod offset)
+                                If latest_offset Mod offset <> 0 Then
+                                    latest_offset = latest_offset - (latest_offset Mod offset)
                                 End If
                                 'calculate the postion available on the next slot (ex .7 slot will have an available postion on the next .5 slot)
-                                RTD_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
-                                'convert the RTD_offset into slot number
-                                z = (RTD_offset \ offset)
+                                latest_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
+                                'convert the latest_offset into slot number
+                                z = (latest_offset \ offset)
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
                                 End If
@@ -347,12 +345,12 @@ Partial Public Class Form1
 
                                 'makes sure the rtd starts of a slot and not just somewhere (e.g .15, .1, and then .5 into 1 slot)
                                 'calculate the postion available on the next slot (ex .7 slot will have an available postion on the next .5 slot)
-                                RTD_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
-                                If RTD_offset Mod offset <> 0 Then
-                                    RTD_offset = RTD_offset - (RTD_offset Mod offset)
+                                latest_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
+                                If latest_offset Mod offset <> 0 Then
+                                    latest_offset = latest_offset - (latest_offset Mod offset)
                                 End If
-                                'convert the RTD_offset into slot number
-                                z = (RTD_offset \ offset)
+                                'convert the latest_offset into slot number
+                                z = (latest_offset \ offset)
 
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
@@ -408,12 +406,12 @@ Partial Public Class Form1
 
 
                                 'makes sure the rtd starts of a slot and not just somewhere (e.g .15, .1, and then .5 into 1 slot)
-                                RTD_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
-                                If RTD_offset Mod offset <> 0 Then
-                                    RTD_offset = RTD_offset - (RTD_offset Mod offset)
+                                latest_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
+                                If latest_offset Mod offset <> 0 Then
+                                    latest_offset = latest_offset - (latest_offset Mod offset)
                                 End If
-                                'convert the RTD_offset into slot number
-                                z = (RTD_offset \ offset)
+                                'convert the latest_offset into slot number
+                                z = (latest_offset \ offset)
 
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
@@ -459,12 +457,12 @@ Partial Public Class Form1
                             If ln_input_message_map(j - 1).rateGroup = 5 * 2 ^ msg_spacer Then
 
                                 'makes sure the rtd starts of a slot and not just somewhere (e.g .15, .1, and then .5 into 1 slot)
-                                RTD_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
-                                If RTD_offset Mod offset <> 0 Then
-                                    RTD_offset = RTD_offset - (RTD_offset Mod offset)
+                                latest_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
+                                If latest_offset Mod offset <> 0 Then
+                                    latest_offset = latest_offset - (latest_offset Mod offset)
                                 End If
-                                'convert the RTD_offset into slot number
-                                z = (RTD_offset \ offset)
+                                'convert the latest_offset into slot number
+                                z = (latest_offset \ offset)
 
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
@@ -517,12 +515,12 @@ Partial Public Class Form1
                             If ln_input_message_map(j - 1).rateGroup = 5 * 2 ^ msg_spacer Then
 
                                 'makes sure the rtd starts of a slot and not just somewhere (e.g .15, .1, and then .5 into 1 slot)
-                                RTD_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
-                                If RTD_offset Mod offset <> 0 Then
-                                    RTD_offset = RTD_offset - (RTD_offset Mod offset)
+                                latest_offset = (ln_input_message_map(j - 1).rateGroup * 100) - ln_input_message_map(j - 1).msgOffset
+                                If latest_offset Mod offset <> 0 Then
+                                    latest_offset = latest_offset - (latest_offset Mod offset)
                                 End If
-                                'convert the RTD_offset into slot number
-                                z = (RTD_offset \ offset)
+                                'convert the latest_offset into slot number
+                                z = (latest_offset \ offset)
 
                                 If faster_than_20ms_used AndAlso z > (10000 \ offset) Then
                                     z = (10000 \ offset)
@@ -586,19 +584,19 @@ Partial Public Class Form1
                     If ln_output_message_map(y - 1).rateGroup = 5 * 2 ^ msg_spacer Then
 
                         'makes sure the rtd starts of a slot and not just somewhere (e.g .15, .1, and then .5 into 1 slot)
-                        RTD_offset = (ln_output_message_map(y - 1).rateGroup * 100) - OUTPUT_PROCESSING_TIME
-                        'convert the RTD_offset into slot number
-                        RTD_offset = RTD_offset \ offset
+                        latest_offset = (ln_output_message_map(y - 1).rateGroup * 100) - OUTPUT_PROCESSING_TIME
+                        'convert the latest_offset into slot number
+                        latest_offset = latest_offset \ offset
 
                         ' Outputs have a slot map of their own, so they never compete with inputs
                         ' for a slot. The latest slot always uses OUTPUT_PROCESSING_TIME, not the
                         ' stored msgOffset. For example, rate group 10 at 1000 gives 1000 - 200 =
                         ' 800 and 800 \ 125 = 6. The stored slot offset still adds the message's
                         ' own msgOffset.
-                        If faster_than_20ms_used AndAlso RTD_offset > (10000 \ offset) Then
-                            RTD_offset = (10000 \ offset)
+                        If faster_than_20ms_used AndAlso latest_offset > (10000 \ offset) Then
+                            latest_offset = (10000 \ offset)
                         End If
-                        x = RTD_offset
+                        x = latest_offset
 
                         'make it possible to get split up timings (e.g. .5 messages in .2, .1, .1, .1)
                         For x = x To 1 Step -1
@@ -777,46 +775,46 @@ Partial Public Class Form1
             CreateMyListViewIn(num_messages_couldnt_fit)
             CreateMyListViewOut(num_output_messages_couldnt_fit)
 
-            ' rg_temp becomes the fastest rate group used on either side. With no messages at all
+            ' lowest_rg becomes the fastest rate group used on either side. With no messages at all
             ' it stays at 500, which leaves both margins large.
-            If lowest_group < highest_group Then
-                rg_temp = lowest_group
+            If lowest_group < out_lowest_group Then
+                lowest_rg = lowest_group
             Else
-                rg_temp = highest_group
+                lowest_rg = out_lowest_group
             End If
 
 
-            Dim temp1, temp2 As Integer
+            Dim input_margin, output_margin As Integer
 
             ' Remaining time in the fastest group after every input block, each one slot wide.
             ' When outputs share that group, their count in it is subtracted too. Example at 1000,
             ' group 20, 10 inputs and 2 outputs in group 20: 20000 - 1250 - 250 = 18500.
-            If highest_group = rg_temp Then
+            If out_lowest_group = lowest_rg Then
                 'if the other rate group is the same
-                temp1 = rg_temp * 1000 - (num_input_messages * offset) - (out_group_used * offset)
+                input_margin = lowest_rg * 1000 - (num_input_messages * offset) - (out_group_used * offset)
             Else
                 'else you have to use a specail formula because one is slower than the other
-                temp1 = rg_temp * 1000 - (num_input_messages * offset)
+                input_margin = lowest_rg * 1000 - (num_input_messages * offset)
             End If
 
             ' Same margin for the output side. When inputs share the fastest group, its input
             ' count is subtracted too.
-            If lowest_group = rg_temp Then
+            If lowest_group = lowest_rg Then
                 'if the rg is the same as above use this one
-                temp2 = rg_temp * 1000 - (num_output_messages * offset) - (group_used * offset)
+                output_margin = lowest_rg * 1000 - (num_output_messages * offset) - (group_used * offset)
             Else
-                temp2 = rg_temp * 1000 - (num_output_messages * offset)
+                output_margin = lowest_rg * 1000 - (num_output_messages * offset)
             End If
 
             ' A margin under four slots on either side (500 at 1000) shows Label46.
-            If temp1 < (4 * offset) Or temp2 < (4 * offset) Then
+            If input_margin < (4 * offset) Or output_margin < (4 * offset) Then
                 Me.Label46.Show()
             Else
                 Me.Label46.Hide()
             End If
 
             'if minor frame is skipped or there is a message that couldn't fit then no go
-            If num_messages_couldnt_fit > 0 Or num_output_messages_couldnt_fit > 0 Or temp1 < (4 * offset) Or temp2 < (4 * offset) Then
+            If num_messages_couldnt_fit > 0 Or num_output_messages_couldnt_fit > 0 Or input_margin < (4 * offset) Or output_margin < (4 * offset) Then
                 ' Overall no-go: any input or output message that missed a slot, or either margin
                 ' under four slots.
                 Me.Label45.Show()
