@@ -106,33 +106,33 @@ Partial Public Class Form1
     ''' was typing. Changing Text here raises TextChanged again, so the calling handler runs a
     ''' second time with the cleaned text, which then has nothing left to strip.
     ''' </summary>
-    Private Sub check_for_number(ByVal TextBox1 As TextBox)
+    Private Sub check_for_number(ByVal box As TextBox)
         Dim c As String
-        Dim cterTest As String = TextBox1.Text
-        Dim insertPoint As Integer = TextBox1.SelectionStart
+        Dim cleanedText As String = box.Text
+        Dim insertPoint As Integer = box.SelectionStart
         Dim lenReduce As Integer
         Dim i As Integer
-        For i = 0 To TextBox1.Text.Length - 1
-            c = TextBox1.Text.Substring(i, 1)
+        For i = 0 To box.Text.Length - 1
+            c = box.Text.Substring(i, 1)
             If Not charactersAllowed.Contains(c) Then
                 ' Replace drops every occurrence of c, not just the one at position i. The loop
                 ' still walks the original text, so later copies of the same character find
                 ' nothing left to remove.
-                cterTest = cterTest.Replace(c, String.Empty)
+                cleanedText = cleanedText.Replace(c, String.Empty)
                 ' Every character removed stood before the caret, in what was just typed or pasted.
                 ' For "12a" with the caret at 3, the text becomes "12" and the caret ends at 2.
-                lenReduce = TextBox1.Text.Length - cterTest.Length
+                lenReduce = box.Text.Length - cleanedText.Length
             End If
         Next
         ' Digits that take the count past Int32 are refused too, from the caret backwards, so the
         ' handlers' Convert.ToInt32 always succeeds.
-        Do While cterTest <> "" AndAlso Not Integer.TryParse(cterTest, Nothing)
+        Do While cleanedText <> "" AndAlso Not Integer.TryParse(cleanedText, Nothing)
             lenReduce = lenReduce + 1
-            cterTest = cterTest.Remove(insertPoint - lenReduce, 1)
+            cleanedText = cleanedText.Remove(insertPoint - lenReduce, 1)
         Loop
-        TextBox1.Text = cterTest
+        box.Text = cleanedText
         ' A selection length of 0 only places the caret and selects nothing.
-        TextBox1.[Select](insertPoint - lenReduce, 0)
+        box.Select(insertPoint - lenReduce, 0)
     End Sub
 
     Private Sub RTD_5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RTD_5.TextChanged
