@@ -1,5 +1,3 @@
-Imports System.IO.Ports 'to access serial ports
-Imports System.Drawing.Drawing2D
 Imports System.Diagnostics
 
 
@@ -218,9 +216,6 @@ Partial Public Class Form1
             MsgBox("err", MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
-#End Region
-#Region "Settings calc_ntwntw_redundancy Change"
-
 #End Region
 
 

@@ -1,5 +1,3 @@
-Imports Microsoft.VisualBasic.PowerPacks
-
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
