@@ -48,7 +48,6 @@ Partial Public Class Form1
         Dim num_output_messages_couldnt_fit As Integer 'number of output messages that couldn't be placed
 
         Dim latest_offset As Integer
-        Dim redundant_used As Boolean
         Dim faster_than_20ms_used As Boolean
         ' Rate group = 5 * 2 ^ msg_spacer, so 5 gives 160 and 0 gives 5.
         Dim msg_spacer As Integer 'stores how many 8 slots are available
@@ -58,7 +57,6 @@ Partial Public Class Form1
         Dim group_used As Integer 'number in each group in the for statement
         Dim out_group_used As Integer 'number in each output group in the for statement
 
-        redundant_used = False
         faster_than_20ms_used = False
         Try
 
@@ -125,12 +123,8 @@ Partial Public Class Form1
                         End If
 
                         group_used = group_used + 1 'update the number being used in the current group
-                        ' Group 5 sets redundant_used. Group 10 sets faster_than_20ms_used, which
-                        ' caps the slot search and greys the unused columns. Group 5 alone does
-                        ' not set faster_than_20ms_used.
-                        If msg_spacer = 0 Then
-                            redundant_used = True
-                        End If
+                        ' Group 10 sets faster_than_20ms_used, which caps the slot search and
+                        ' greys the unused columns. Group 5 alone does not set it.
                         If msg_spacer = 1 Then
                             faster_than_20ms_used = True
                         End If
@@ -161,9 +155,6 @@ Partial Public Class Form1
                         End If
 
                         out_group_used = out_group_used + 1 'update the number being used in the current group
-                        If msg_spacer = 0 Then
-                            redundant_used = True
-                        End If
                         If msg_spacer = 1 Then
                             faster_than_20ms_used = True
                         End If
@@ -184,8 +175,6 @@ Partial Public Class Form1
                 msg_spacer = msg_spacer - 1
             Loop While msg_spacer >= 0
 
-            Dim number_of_messages(6) As Integer
-            Dim num_of_mgs_missed(6) As Integer
             Dim offset As Integer
 
             num_messages_couldnt_fit = 0
@@ -196,8 +185,7 @@ Partial Public Class Form1
             msg_spacer = 5
             ' Rate groups are worked slowest first, from 160 (msg_spacer 5) down to 5 (msg_spacer
             ' 0), so slower groups claim the late slots before faster ones. The last pass tests 5
-            ' * 2 ^ -1 = 2.5, which no stored rate group equals. It places nothing, so the
-            ' counters indexed by msg_spacer never see -1.
+            ' * 2 ^ -1 = 2.5, which no stored rate group equals, so it places nothing.
             Do
 
                 For j = 1 To num_input_messages
@@ -259,7 +247,6 @@ Partial Public Class Form1
                                 ' entirely, e.g. rate group 5 RTD: 500 - 1200 = -700 and -700 \
                                 ' 125 = -5.
                                 If x <= 0 Then
-                                    num_of_mgs_missed(msg_spacer) = num_of_mgs_missed(msg_spacer) + 1
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockNam = ln_input_message_map(j - 1).blockNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockCodeNam = ln_input_message_map(j - 1).blockCodeNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).rateGroup = ln_input_message_map(j - 1).rateGroup
@@ -275,7 +262,6 @@ Partial Public Class Form1
                                     num_messages_couldnt_fit = num_messages_couldnt_fit + 1
 
                                 End If
-                                number_of_messages(msg_spacer) = number_of_messages(msg_spacer) + 1
                             End If
 
                         Case "TC"
@@ -314,7 +300,6 @@ Partial Public Class Form1
                                 Next x
 
                                 If x <= 0 Then
-                                    num_of_mgs_missed(msg_spacer) = num_of_mgs_missed(msg_spacer) + 1
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockNam = ln_input_message_map(j - 1).blockNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockCodeNam = ln_input_message_map(j - 1).blockCodeNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).rateGroup = ln_input_message_map(j - 1).rateGroup
@@ -327,7 +312,6 @@ Partial Public Class Form1
                                     num_messages_couldnt_fit = num_messages_couldnt_fit + 1
 
                                 End If
-                                number_of_messages(msg_spacer) = number_of_messages(msg_spacer) + 1
                             End If
 
                     End Select
@@ -375,7 +359,6 @@ Partial Public Class Form1
                                 Next x
 
                                 If x <= 0 Then
-                                    num_of_mgs_missed(msg_spacer) = num_of_mgs_missed(msg_spacer) + 1
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockNam = ln_input_message_map(j - 1).blockNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockCodeNam = ln_input_message_map(j - 1).blockCodeNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).rateGroup = ln_input_message_map(j - 1).rateGroup
@@ -388,7 +371,6 @@ Partial Public Class Form1
                                     num_messages_couldnt_fit = num_messages_couldnt_fit + 1
 
                                 End If
-                                number_of_messages(msg_spacer) = number_of_messages(msg_spacer) + 1
                             End If
 
                     End Select
@@ -436,7 +418,6 @@ Partial Public Class Form1
                                 Next x
 
                                 If x <= 0 Then
-                                    num_of_mgs_missed(msg_spacer) = num_of_mgs_missed(msg_spacer) + 1
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockNam = ln_input_message_map(j - 1).blockNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockCodeNam = ln_input_message_map(j - 1).blockCodeNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).rateGroup = ln_input_message_map(j - 1).rateGroup
@@ -449,7 +430,6 @@ Partial Public Class Form1
                                     num_messages_couldnt_fit = num_messages_couldnt_fit + 1
 
                                 End If
-                                number_of_messages(msg_spacer) = number_of_messages(msg_spacer) + 1
                             End If
 
 
@@ -487,7 +467,6 @@ Partial Public Class Form1
                                 Next x
 
                                 If x <= 0 Then
-                                    num_of_mgs_missed(msg_spacer) = num_of_mgs_missed(msg_spacer) + 1
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockNam = ln_input_message_map(j - 1).blockNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockCodeNam = ln_input_message_map(j - 1).blockCodeNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).rateGroup = ln_input_message_map(j - 1).rateGroup
@@ -500,7 +479,6 @@ Partial Public Class Form1
                                     num_messages_couldnt_fit = num_messages_couldnt_fit + 1
 
                                 End If
-                                number_of_messages(msg_spacer) = number_of_messages(msg_spacer) + 1
                             End If
 
                     End Select
@@ -545,7 +523,6 @@ Partial Public Class Form1
                                 Next x
 
                                 If x <= 0 Then
-                                    num_of_mgs_missed(msg_spacer) = num_of_mgs_missed(msg_spacer) + 1
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockNam = ln_input_message_map(j - 1).blockNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).blockCodeNam = ln_input_message_map(j - 1).blockCodeNam
                                     ln_messages_that_couldnt_fit(num_messages_couldnt_fit).rateGroup = ln_input_message_map(j - 1).rateGroup
@@ -558,7 +535,6 @@ Partial Public Class Form1
                                     num_messages_couldnt_fit = num_messages_couldnt_fit + 1
 
                                 End If
-                                number_of_messages(msg_spacer) = number_of_messages(msg_spacer) + 1
                             End If
 
                     End Select
